@@ -19,7 +19,7 @@ Partial Public Class Form1
 #End Region
 
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '++++ Build Context menu's ++++++++++++++++++++++++++++++
         pnlToolBar.ContextMenu = New ContextMenu
@@ -62,7 +62,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ConversionCalc_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ConversionCalc_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         '+++ Enter must calculate +++++++++++++++++++++++++++
         Const CR As Keys = Keys.Enter
         Dim Bool As Boolean = True
@@ -86,7 +86,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ConversionCalc_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ConversionCalc_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         '+++ Add hot key enter ctl-c private sub +++++++++++++++++
 
         If e.KeyCode = Keys.Delete And e.Modifiers = Keys.Control Then
@@ -159,7 +159,8 @@ Partial Public Class Form1
     CmnuMPICalc.DrawItem, _
     CmnuMDec2Frac.DrawItem, _
     CmnuMSIPrefixes.DrawItem, _
-    CmnuAbout.DrawItem, Sep1.DrawItem, Sep2.DrawItem, Sep3.DrawItem, Sep4.DrawItem, Sep5.DrawItem, Sep6.DrawItem, Sep7.DrawItem, Sep8.DrawItem
+    CmnuSort.DrawItem, CmnuEquivalents.DrawItem, CmnuMEquivalents.DrawItem, _
+    CmnuAbout.DrawItem, Sep1.DrawItem, Sep2.DrawItem, Sep3.DrawItem, Sep4.DrawItem, Sep5.DrawItem, Sep6.DrawItem, Sep7.DrawItem, Sep8.DrawItem, Sep9.DrawItem
 
         Dim T As Byte
         'Mid size of image list is 18
@@ -256,7 +257,8 @@ Partial Public Class Form1
     CmnuMPICalc.MeasureItem, _
     CmnuMDec2Frac.MeasureItem, _
     CmnuMSIPrefixes.MeasureItem, _
-    CmnuAbout.MeasureItem, Sep1.MeasureItem, Sep2.MeasureItem, Sep3.MeasureItem, Sep4.MeasureItem, Sep5.MeasureItem, Sep6.MeasureItem, Sep7.MeasureItem, Sep8.MeasureItem
+    CmnuSort.MeasureItem, CmnuEquivalents.MeasureItem, CmnuMEquivalents.MeasureItem, _
+    CmnuAbout.MeasureItem, Sep1.MeasureItem, Sep2.MeasureItem, Sep3.MeasureItem, Sep4.MeasureItem, Sep5.MeasureItem, Sep6.MeasureItem, Sep7.MeasureItem, Sep8.MeasureItem, Sep9.MeasureItem
 
         MeasureItem(e, CType(sender, MenuItem))
     End Sub

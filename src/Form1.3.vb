@@ -43,7 +43,8 @@ Partial Public Class Form1
   Handles CmnuCalcs.Click, CmnuDec2Frac.Click, CmnuPICalc.Click, CmnuWinCalc.Click, _
    CmnuExit.Click, CmnuOnTop.Click, CmnuHelp.Click, CmnuClearCalc.Click, CmnuCopy.Click, _
    CmnuPaste.Click, CmnuMDec2Frac.Click, CmnuMPICalc.Click, CmnuMWinCalc.Click, CmnuSIPrefixes.Click, _
-   CmnuMSIPrefixes.Click, CmnuAbout.Click, CmnuPrint.Click
+   CmnuMSIPrefixes.Click, CmnuAbout.Click, CmnuPrint.Click, CmnuSort.Click, CmnuEquivalents.Click, _
+   CmnuMEquivalents.Click
         Dim pr2 As PI
         Dim df2 As Dec2Frac
         Dim oa2 As About
@@ -69,13 +70,12 @@ Partial Public Class Form1
                 Dim tmplaFormula As String
 
                 ' This only builds the formula text for the printout; nothing here computes the
-                ' result. Density and FlowVolume print Out/In, while the default prints In/Out.
+                ' result. FlowVolume prints Out/In, while the default prints In/Out.
                 ' For example, Qty 2, InFactor 1000 and OutFactor 1 prints "2 * (1000 / 1)" by
-                ' default, but "2 * (1 / 1000)" for Density.
+                ' default, but "2 * (1 / 1000)" for FlowVolume.
                 If ConversionType = "Temperature" Then
                     tmplaFormula = TemperatureFormula
-                ElseIf ConversionType = "Density" Or _
-                       ConversionType = "FlowVolume" Then
+                ElseIf ConversionType = "FlowVolume" Then
                     tmplaFormula = Qty & " * (" & OutFactor.ToString & " / " & _
                             InFactor.ToString & ")"
                 ElseIf ConversionType = "Frequency" Then
@@ -218,7 +218,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
         TimeCount += 1
         ' Six ticks at 50 ms gives the repaint delay; the timer switches itself off so the repaint
@@ -269,6 +269,8 @@ Partial Public Class Form1
     ''' status bar. Any sender that is not matched clears the status text.
     ''' </summary>
     Private Sub HandleSelect(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        btnAcceleration.MouseEnter, _
+        btnEqual.MouseEnter, _
         btnAngle.MouseEnter, _
         btnAngularVelocity.MouseEnter, _
         btnArea.MouseEnter, _
@@ -497,7 +499,7 @@ Partial Public Class Form1
     ''' Checking again on activation picks up clipboard changes made in other programs while this
     ''' form was in the background.
     ''' </summary>
-    Private Sub Form1_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         CheckClipboard()
     End Sub
 

@@ -4,6 +4,36 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
 #Region "Load Conversion Units"
+	Dim AccelerationUnits(22) As String
+	Dim AngleUnits(9) As String
+	Dim AngularVelocityUnits(11) As String
+	Dim AreaUnits(32) As String
+	Dim CapacitanceUnits(10) As String
+	Dim ChargeUnits(18) As String
+	Dim CurrentUnits(8) As String
+	Dim DensityUnits(35) As String
+	Dim EnergyUnits(35) As String
+	Dim FlowMassUnits(17) As String
+	Dim FlowMolarUnits(11) As String
+	Dim FlowVolumeUnits(63) As String
+	Dim FrequencyUnits(16) As String
+	Dim InductanceUnits(11) As String
+	Dim IlluminanceUnits(7) As String
+	Dim LinearUnits(61) As String
+	Dim LuminanceUnits(12) As String
+	Dim MassUnits(35) As String
+	Dim PermeabilityUnits(4) As String
+	Dim PowerUnits(49) As String
+	Dim PressureUnits(43) As String
+	Dim TelecommunicationUnits(68) As String
+	Dim TemperatureUnits(4) As String
+	Dim TimeUnits(25) As String
+	Dim TorqueUnits(21) As String
+	Dim VelocityUnits(27) As String
+	Dim ViscosityDynamicUnits(14) As String
+	Dim ViscosityKinematicUnits(14) As String
+	Dim VolumeUnits(51) As String
+
 	''' <summary>
 	''' Fills each category's unit array with its display text, one assignment per index. Every
 	''' array must already be allocated before this runs. A Nothing array throws

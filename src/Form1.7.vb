@@ -12,9 +12,9 @@ Partial Public Class Form1
         ' to the item added to the list. With no selection or an unmatched item, no case runs and
         ' InFactor keeps whatever the previous conversion left in it.
         Select Case lbUnitsIn.SelectedItem
-            Case Is = "atmoic mass unit (chemical) (AMU (chemical))"
+            Case Is = "atmoic mass unit (chemical) (AMU(chemical))"
                 InFactor = 1.49209479E-10
-            Case Is = "atmoic mass unit (physical) (AMU (physical))"
+            Case Is = "atmoic mass unit (physical) (AMU(physical))"
                 InFactor = 1.491687882E-10
             Case Is = "British thermal unit (39ºF) (Btu(39ºF))"
                 InFactor = 1059.67
@@ -39,7 +39,7 @@ Partial Public Class Form1
             Case Is = "calorie (th) (cal(th))"
                 InFactor = 4.184
             Case Is = "electronvolt (eV)"
-                InFactor = 1.0602177E-19
+                InFactor = 1.602177E-19
             ' Two list items share one factor because they name the same amount of energy.
             Case Is = "erg", "dyne-centimeter"
                 InFactor = 0.0000001
@@ -86,9 +86,9 @@ Partial Public Class Form1
         ' This block must carry the same strings and factors as the input block above. A unit
         ' changed or added in only one of them converts correctly in one direction only.
         Select Case lbUnitsOut.SelectedItem
-            Case Is = "atmoic mass unit (chemical) (AMU (chemical))"
+            Case Is = "atmoic mass unit (chemical) (AMU(chemical))"
                 OutFactor = 1.49209479E-10
-            Case Is = "atmoic mass unit (physical) (AMU (physical))"
+            Case Is = "atmoic mass unit (physical) (AMU(physical))"
                 OutFactor = 1.491687882E-10
             Case Is = "British thermal unit (39ºF) (Btu(39ºF))"
                 OutFactor = 1059.67
@@ -113,7 +113,7 @@ Partial Public Class Form1
             Case Is = "calorie (th) (cal(th))"
                 OutFactor = 4.184
             Case Is = "electronvolt (eV)"
-                OutFactor = 1.0602177E-19
+                OutFactor = 1.602177E-19
             Case Is = "erg", "dyne-centimeter"
                 OutFactor = 0.0000001
             Case Is = "foot pound-force (ft-lbf)"

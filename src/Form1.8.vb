@@ -336,12 +336,13 @@ Partial Public Class Form1
         System.Diagnostics.Process.Start("http://www.unitconverter.example/")
     End Sub
 
-    Private winPath As String
+    Private winPath As String = Environment.GetEnvironmentVariable("SystemRoot") & "\winsetdc.ini"
     Private Code As String
     ''' <summary>
     ''' Shared, so there is one flag for the application rather than one per form instance.
     ''' </summary>
     Public Shared Time2Register As Boolean
+    Public Shared CloseAll As Boolean
 
     Private Sub CreateCodeFile()
         Dim Year, Month, Day As String
@@ -386,7 +387,7 @@ Partial Public Class Form1
         ' This undoes CreateCodeFile: it subtracts 14 and divides by 60 to get back the yyMMdd
         ' digits.
         Dim RealCode As String = CType(Val(Code.ToString) - 14, Double) / 60
-        If Not RealCode.StartsWith("1") Then RealCode = "0" & RealCode
+        If RealCode.Length < 6 Then RealCode = "0" & RealCode
         Dim Year, Month, Day As String
         ' The first two characters are the year, the next two the month, and the last two the day.
         Year = RealCode.Remove(2, RealCode.Length - 2)
@@ -419,7 +420,7 @@ Partial Public Class Form1
         e.Graphics.DrawRectangle(pen, rect)
         Me.ResumeLayout()
     End Sub
-    Private Sub pnlMain_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub pnlMain_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlMain.Paint
         Me.SuspendLayout()
         Dim pen As New Pen(Color.SteelBlue, 1)
         ' Each border starts one pixel above and left of the control and is one pixel larger, so
@@ -430,7 +431,7 @@ Partial Public Class Form1
         e.Graphics.DrawRectangle(pen, tbResults.Location.X - 1, tbResults.Location.Y - 1, tbResults.Width + 1, tbResults.Height + 1)
         Me.ResumeLayout()
     End Sub
-    Private Sub lblTime_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub lblTime_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles lblTime.Paint
         ' The gradient runs from white at the top to grey at the bottom, spanning the label
         ' height.
         e.Graphics.FillRectangle(New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, lblTime.Height), Color.White, Color.FromArgb(210, 220, 221)), ClientRectangle)

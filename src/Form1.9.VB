@@ -15,7 +15,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Keeps form in proportions while resizing
     ''' </summary>
-    Private Sub Form1_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         If Me.WindowState = FormWindowState.Minimized Or Me.Width < 350 Then Exit Sub
         Me.SuspendLayout()
 
@@ -27,7 +27,7 @@ Partial Public Class Form1
         If (newHeight Mod 14) > 7 Then
             newHeight += 14 - (newHeight Mod 14)
         Else
-            newHeight = newHeight \ 14 * 14
+            newHeight = (newHeight \ 14) * 14
         End If
 
         tbQtyIn.Width = 254 + deltaX
@@ -54,7 +54,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Flashing fix
     ''' </summary>
-    Private Sub Form1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
 
         Const tPushed As Boolean = True
 

@@ -1,6 +1,10 @@
 Partial Class Form1
     Inherits System.Windows.Forms.Form
 
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents imgEqual As System.Windows.Forms.ImageList
     Friend WithEvents btnViscosityDynamic As FlatButton
     Friend WithEvents tbQtyIn As System.Windows.Forms.TextBox
     Friend WithEvents tbResults As System.Windows.Forms.TextBox

@@ -10,6 +10,23 @@ Partial Public Class Form1
 
 #Region " Windows Form Designer generated code "
 
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
 
     ''' <summary>
     ''' WithEvents lets handlers bind through Handles clauses, and assigning a new object to one of
@@ -56,6 +73,9 @@ Partial Public Class Form1
     Friend WithEvents btnTelecommunications As FlatButton
     Friend WithEvents btnViscosityKinematic As FlatButton
     Friend WithEvents CmnuCalcs As System.Windows.Forms.MenuItem
+    Friend WithEvents Sep9 As System.Windows.Forms.MenuItem
+    Friend WithEvents CmnuEquivalents As System.Windows.Forms.MenuItem
+    Friend WithEvents CmnuMEquivalents As System.Windows.Forms.MenuItem
 #End Region
 
 End Class

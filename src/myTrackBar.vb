@@ -88,7 +88,7 @@ Public Class myTrackBar
 
     End Sub
 
-    Private Sub pnlTrack_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTrack.MouseUp
+    Private Sub pnlTrack_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTrack.MouseUp, picButton.MouseUp
         mouseInTraslazione = False
     End Sub
 
