@@ -6,6 +6,7 @@ root=$(cd "$(dirname "$0")/.." && pwd)
 dotnet build "$root/tests/Conversions.Tests/Conversions.Tests.vbproj" -nologo -v q
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 export NUMBER_OF_PROCESSORS="$(nproc)" MONO_REGISTRY_PATH="$root/stubs/registry" MONO_IOMAP=all
+export FONTCONFIG_FILE="$root/stubs/fonts.conf"
 export PATH="$root/stubs/bin:$PATH" CONVERSIONS_BROWSER_LOG="${TMPDIR:-/tmp}/conversions-urls.txt"
 log="${TMPDIR:-/tmp}/conversions-tests.log"
 # The runner sits beside the program, so Application.StartupPath finds License.rtf and ContactUs.rtf.
