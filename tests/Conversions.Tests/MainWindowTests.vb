@@ -157,6 +157,18 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ResizingKeepsListsInProportionInWholeRows()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ui.StartMain()
+                   main.Size = New Size(700, 650)
+                   Assert.Equal(308, main.lbUnitsIn.Height)
+                   Assert.Equal(286 + 49, main.lbUnitsIn.Width)
+                   Assert.Equal(main.lbUnitsIn.Size, main.lbUnitsOut.Size)
+                   Assert.Equal(main.lbUnitsIn.Right + 8, main.lbUnitsOut.Left)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AlwaysKeepVisibleTogglesTopMostAndButton()
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.StartMain()
