@@ -42,12 +42,9 @@ Public Class ConversionTests
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.StartMain()
                    CType(Ui.Field(main, "_btn" & category), FlatButton).PerformClick()
-                   main.lbUnitsIn.SelectedItem = unitIn
-                   main.lbUnitsOut.SelectedItem = unitOut
+                   Ui.Calculate(main, unitIn, unitOut, CStr(qty))
                    Assert.Equal(unitIn, main.lbUnitsIn.SelectedItem)
                    Assert.Equal(unitOut, main.lbUnitsOut.SelectedItem)
-                   main.tbQtyIn.Text = CStr(qty)
-                   Ui.Press(main, ChrW(13))
                    Assert.Equal(expected, CDbl(main.tbResults.Text), Math.Abs(expected) * 0.000000001)
                End Sub)
     End Sub

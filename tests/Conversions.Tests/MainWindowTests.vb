@@ -6,13 +6,6 @@ Public Class MainWindowTests
         Return Path.Combine(Environment.GetEnvironmentVariable("SystemRoot"), "winsetdc.ini")
     End Function
 
-    Private Shared Sub Calculate(ByVal main As Form1, ByVal unitIn As String, ByVal unitOut As String, ByVal qty As String)
-        main.lbUnitsIn.SelectedItem = unitIn
-        main.lbUnitsOut.SelectedItem = unitOut
-        main.tbQtyIn.Text = qty
-        Ui.Press(main, ChrW(13))
-    End Sub
-
     <Fact>
     Public Sub FreshStartWritesTodaysCodeAndOpensOnVolume()
         Ui.Run(Sub()
@@ -72,7 +65,7 @@ Public Class MainWindowTests
     Public Sub EnterCalculatesThenClearsAndEditsClearTheResult()
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.StartMain()
-                   Calculate(main, "litre (L)", "millilitre (mL)", "2")
+                   Ui.Calculate(main, "litre (L)", "millilitre (mL)", "2")
                    Assert.Equal(2000, CDbl(main.tbResults.Text))
                    Assert.True(main.btnCopy.Enabled)
                    Assert.Equal("litre (L)", main.lblInput.Text)
@@ -81,7 +74,7 @@ Public Class MainWindowTests
                    Assert.Equal("", main.tbQtyIn.Text)
                    Assert.Equal("", main.tbResults.Text)
 
-                   Calculate(main, "litre (L)", "millilitre (mL)", "3")
+                   Ui.Calculate(main, "litre (L)", "millilitre (mL)", "3")
                    main.lbUnitsOut.SelectedItem = "centilitre (cL)"
                    Assert.Equal("", main.tbResults.Text)
                    Assert.False(main.btnCopy.Enabled)
@@ -125,7 +118,7 @@ Public Class MainWindowTests
     Public Sub CopyThenPasteOnlyForNumericClipboardText()
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.StartMain()
-                   Calculate(main, "litre (L)", "millilitre (mL)", "1.5")
+                   Ui.Calculate(main, "litre (L)", "millilitre (mL)", "1.5")
                    main.ActiveControl = main.tbResults
                    main.tbResults.SelectAll()
                    main.CmnuCopy.PerformClick()
@@ -147,10 +140,10 @@ Public Class MainWindowTests
     Public Sub ClearCalculatorAndCtrlDelEmptyBothBoxes()
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.StartMain()
-                   Calculate(main, "litre (L)", "millilitre (mL)", "1")
+                   Ui.Calculate(main, "litre (L)", "millilitre (mL)", "1")
                    main.CmnuClearCalc.PerformClick()
                    Assert.Equal("", main.tbQtyIn.Text & main.tbResults.Text)
-                   Calculate(main, "litre (L)", "millilitre (mL)", "1")
+                   Ui.Calculate(main, "litre (L)", "millilitre (mL)", "1")
                    Ui.KeyDown(main, Keys.Control Or Keys.Delete)
                    Assert.Equal("", main.tbQtyIn.Text & main.tbResults.Text)
                End Sub)
@@ -189,7 +182,7 @@ Public Class MainWindowTests
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.StartMain()
                    CType(Ui.Field(main, "_" & category), FlatButton).PerformClick()
-                   Calculate(main, unitIn, unitOut, qty)
+                   Ui.Calculate(main, unitIn, unitOut, qty)
                    Ui.OnDialog(Of Form)(Sub(dialog) dialog.Close(), main)
                    main.CmnuPrint.PerformClick()
                    Dim printed As String = CStr(Ui.Field(main, "textToPrint"))

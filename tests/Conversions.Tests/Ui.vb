@@ -46,6 +46,14 @@ Module Ui
         Return main
     End Function
 
+    ''' <summary>Chooses both units, types the quantity and presses Enter in the main window.</summary>
+    Sub Calculate(ByVal main As Conversions.Form1, ByVal unitIn As String, ByVal unitOut As String, ByVal qty As String)
+        main.lbUnitsIn.SelectedItem = unitIn
+        main.lbUnitsOut.SelectedItem = unitOut
+        main.tbQtyIn.Text = qty
+        Press(main, ChrW(13))
+    End Sub
+
     Function Field(ByVal target As Object, ByVal name As String) As Object
         Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
     End Function
