@@ -196,14 +196,21 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
+    ''' <summary>Mono names a program that a script started by its path (/usr/bin/xcalc).</summary>
+    Private Shared Function IsXcalc(ByVal candidate As Process) As Boolean
+        Try
+            Return Path.GetFileName(candidate.ProcessName) = "xcalc"
+        Catch ex As InvalidOperationException ' it has ended meanwhile
+            Return False
+        End Try
+    End Function
+
     <Fact>
     Public Sub CalculatorsAndHelpTopicsOpenFromTheMenus()
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.StartMain()
-                   Dim folder As String = Environment.GetEnvironmentVariable("SystemRoot")
-                   File.WriteAllText(Path.Combine(folder, "calc.exe"), "#!/bin/sh" & vbLf & "touch """ & folder & "/calc-ran""" & vbLf)
-                   Process.Start("chmod", "+x " & Path.Combine(folder, "calc.exe")).WaitForExit()
-                   Environment.SetEnvironmentVariable("PATH", folder & ":" & Environment.GetEnvironmentVariable("PATH"))
+                   Dim xcalcs As Func(Of Integer()) = Function() Process.GetProcesses().Where(AddressOf IsXcalc).Select(Function(p) p.Id).ToArray()
+                   Dim before As Integer() = xcalcs()
                    main.CmnuWinCalc.PerformClick()
                    main.CmnuPICalc.PerformClick()
                    main.CmnuMDec2Frac.PerformClick()
@@ -212,11 +219,15 @@ Public Class MainWindowTests
                    main.CmnuMEquivalents.PerformClick()
                    Assert.Single(Application.OpenForms.OfType(Of PI)())
                    Assert.Single(Application.OpenForms.OfType(Of Dec2Frac)())
+                   ' The project's stubs/bin/calc.exe, on the PATH that tests/run.sh sets, hands on to xcalc.
+                   Dim started As Integer() = {}
                    Dim deadline As Date = Now.AddSeconds(10)
-                   While Not File.Exists(Path.Combine(folder, "calc-ran")) AndAlso Now < deadline
+                   While started.Length = 0 AndAlso Now < deadline
                        Threading.Thread.Sleep(100)
+                       started = xcalcs().Except(before).ToArray()
                    End While
-                   Assert.True(File.Exists(Path.Combine(folder, "calc-ran")))
+                   Assert.Single(started)
+                   Process.GetProcessById(started(0)).Kill()
                End Sub)
     End Sub
 
