@@ -24,6 +24,8 @@ Public Class DotNetToolbar
         _buttons = New DotNetToolbarButtonCollection(Me)
         Me.SetStyle(ControlStyles.DoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or _
             ControlStyles.UserPaint Or ControlStyles.ResizeRedraw, True)
+        ' A toolbar never takes the focus: a click leaves it on the control the user was in.
+        Me.SetStyle(ControlStyles.Selectable, False)
     End Sub
 
     Public ReadOnly Property Buttons() As DotNetToolbarButtonCollection

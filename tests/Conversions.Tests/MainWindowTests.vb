@@ -121,12 +121,12 @@ Public Class MainWindowTests
                    Ui.Calculate(main, "litre (L)", "millilitre (mL)", "1.5")
                    main.ActiveControl = main.tbResults
                    main.tbResults.SelectAll()
-                   main.CmnuCopy.PerformClick()
+                   Ui.ClickToolbar(main.DotNetToolbar1, main.btnCopy)
                    Assert.Equal("1500", Clipboard.GetText())
                    Assert.True(main.btnPaste.Enabled)
                    main.ActiveControl = main.tbQtyIn
                    main.tbQtyIn.Clear()
-                   main.CmnuPaste.PerformClick()
+                   Ui.ClickToolbar(main.DotNetToolbar1, main.btnPaste)
                    Assert.Equal("1500", main.tbQtyIn.Text)
 
                    Clipboard.SetText("abc")

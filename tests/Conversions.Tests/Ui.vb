@@ -84,12 +84,16 @@ Module Ui
         Raise(target, "OnMouseUp", args)
     End Sub
 
-    ''' <summary>Clicks a toolbar item where the toolbar draws it.</summary>
+    ''' <summary>
+    ''' Clicks a toolbar item where the toolbar draws it, with the mouse messages a real click sends,
+    ''' so the toolbar's own mouse-down handling moves the focus as a click does.
+    ''' </summary>
     Sub ClickToolbar(ByVal toolbar As DotNetWidgets.DotNetToolbar, ByVal item As DotNetWidgets.DotNetToolbarButtonItem)
         Dim bounds As Rectangle = CType(CallPrivate(toolbar, "ButtonRects"), Rectangle())(toolbar.Buttons.IndexOf(item))
-        Dim args As New MouseEventArgs(MouseButtons.Left, 1, bounds.X + bounds.Width \ 2, bounds.Y + bounds.Height \ 2, 0)
-        Raise(toolbar, "OnMouseDown", args)
-        Raise(toolbar, "OnMouseUp", args)
+        Dim where As New IntPtr((bounds.Y + bounds.Height \ 2) << 16 Or (bounds.X + bounds.Width \ 2))
+        Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+        wndProc.Invoke(toolbar, New Object() {Message.Create(toolbar.Handle, &H201, New IntPtr(1), where)}) ' WM_LBUTTONDOWN
+        wndProc.Invoke(toolbar, New Object() {Message.Create(toolbar.Handle, &H202, IntPtr.Zero, where)}) ' WM_LBUTTONUP
     End Sub
 
     ''' <summary>Runs handler from inside the modal loop once a dialog of type T is showing.</summary>
