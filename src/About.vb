@@ -31,15 +31,18 @@ Public Class About
     Dim Drive, regName, Version, VolName, DriveSize, FreeSpace As String
 
     Private Sub About_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Both files are read in one Try. If License.rtf fails, ContactUs.rtf is not read either,
-        ' and both boxes stay empty without a message.
+        ' Each file is read in its own Try. A file that fails leaves its box empty without a
+        ' message.
         Try
-            Dim strReader2 As System.IO.StreamReader
             Dim fileDNumberR As String = "\License.rtf"
             Dim strReaderR As New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & fileDNumberR)
             rtbLicense.Rtf = strReaderR.ReadToEnd
             strReaderR.Close()
-            fileDNumberR = "\ContactUs.rtf"
+        Catch
+        End Try
+        Try
+            Dim strReader2 As System.IO.StreamReader
+            Dim fileDNumberR As String = "\ContactUs.rtf"
             strReader2 = New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & fileDNumberR)
             rtbContactUs.Rtf = strReader2.ReadToEnd
             strReader2.Close()
@@ -231,8 +234,9 @@ Public Class About
         lvItem = lvwSystemInformation.Items.Add("System Up Time")
         ' TickCount is milliseconds since boot and 3,600,000 ms make an hour. Mid keeps the first
         ' five characters of the text, e.g. 10,000,000 ms gives 2.7777... shown as "2.777".
-        ' TickCount is an Int32 and turns negative after about 24.9 days.
-        lvItem.SubItems.Add(Mid(CDbl(Environment.TickCount / 3600000), 1, 5) & " :Hours")
+        ' TickCount is an Int32 that turns negative after about 24.9 days; its 32 bits are read
+        ' unsigned, which counts on to about 49.7 days.
+        lvItem.SubItems.Add(Mid(CDbl((Environment.TickCount And &HFFFFFFFFL) / 3600000), 1, 5) & " :Hours")
         lvItem = Nothing
 
         '-------------------------------------------------------------------------------------------
@@ -366,6 +370,12 @@ Public Class About
     ''' not 1, 2, 4, 5 or 6 adds no row.
     ''' </summary>
     Public Sub OnEnumObjectReady(ByVal sender As Object, ByVal e As ObjectReadyEventArgs)
+        ' WMI raises this on a thread of its own; the rows and the cursor are set on the dialog's
+        ' thread.
+        If InvokeRequired Then
+            BeginInvoke(New ObjectReadyEventHandler(AddressOf OnEnumObjectReady), sender, e)
+            Exit Sub
+        End If
         Dim DriveSize, DriveLetter, DriveName, DriveName2 As ListViewItem
 
         If IsNothing(e.NewObject.Item("VolumeName")) Then

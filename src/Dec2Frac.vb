@@ -229,7 +229,7 @@ Public Class Dec2Frac
             ' shown above:  if the "/" operator is found and not in first position then
             ' check for decimal place (.).  If not found then at operator is found and Numerator is treated
             ' as a whole number integer.
-            If BlankPos > 0 Then
+            If BlankPos > 0 And BlankPos < SlashPos Then
                 ' this fraction is preceded with a whole number
                 Whole = txtValueIn.Text.Remove(BlankPos, txtValueIn.Text.Length - BlankPos)
                 Numerator = txtValueIn.Text.Remove(0, BlankPos + 1)
@@ -432,7 +432,7 @@ Public Class Dec2Frac
             ' shown above:  if the "/" operator is found and not in first position then
             ' check for decimal place (.).  If not found then at operator is found and Numerator is treated
             ' as a whole number integer.
-            If BlankPos > 0 Then
+            If BlankPos > 0 And BlankPos < SlashPos Then
                 ' this fraction is preceded with a whole number
                 Whole = txtValueIn.Text.Remove(BlankPos, txtValueIn.Text.Length - BlankPos)
                 Numerator = txtValueIn.Text.Remove(0, BlankPos + 1)
@@ -471,6 +471,8 @@ Public Class Dec2Frac
         Else
             ' converts a decimal entry to degrees
             txtResults.Text = Val(txtValueIn.Text) * 360 & "°"
+            EnableCopy()
+            Ok2Clear = True
             pnlMain.Refresh()
         End If
     End Sub
@@ -555,14 +557,14 @@ Public Class Dec2Frac
             If rbApproximate.ImageIndex = 0 Then
                 rbApproximate.ImageIndex = 1
             End If
-            If rbApproximate.ImageIndex <> 3 Then
+            If rbApproximate.ImageIndex <> 4 Then
                 lblApproximate.ForeColor = Color.Black
             End If
         ElseIf sender Is rbExact Or sender Is lblExact Then
             If rbExact.ImageIndex = 0 Then
                 rbExact.ImageIndex = 1
             End If
-            If rbExact.ImageIndex <> 3 Then
+            If rbExact.ImageIndex <> 4 Then
                 lblExact.ForeColor = Color.Black
             End If
         End If
@@ -573,14 +575,14 @@ Public Class Dec2Frac
             If rbApproximate.ImageIndex = 1 Then
                 rbApproximate.ImageIndex = 0
             End If
-            If rbApproximate.ImageIndex <> 3 Then
+            If rbApproximate.ImageIndex <> 4 Then
                 lblApproximate.ForeColor = Color.SteelBlue
             End If
         ElseIf sender Is rbExact Or sender Is lblExact Then
             If rbExact.ImageIndex = 1 Then
                 rbExact.ImageIndex = 0
             End If
-            If rbExact.ImageIndex <> 3 Then
+            If rbExact.ImageIndex <> 4 Then
                 lblExact.ForeColor = Color.SteelBlue
             End If
         End If

@@ -29,7 +29,7 @@ Partial Public Class FlatButton
         _backcolorDown = Color.FromArgb(133, 146, 181)
 
         _imagemargin = 5
-        _text = Name
+        _text = label.Text
 
         _showFocus = False
         TabStop = False
@@ -140,6 +140,10 @@ Partial Public Class FlatButton
         End Get
         Set(ByVal Value As Image)
             _image = Value
+            ' Images derived from the previous image are dropped, so each is built again from this one.
+            _imageSmooth = Nothing
+            _imageRaised = Nothing
+            _imageDown = Nothing
             ' The softened image must be in the picture before LayOutControls, because the layout
             ' sizes the picture from picture.Image.
             SetImageSmooth()
@@ -282,9 +286,13 @@ Partial Public Class FlatButton
         If blueBorder Then
             ' A 1px pen covers width + 1 pixels, so Width - 1 keeps the right and bottom edges
             ' inside the control.
-            e.Graphics.DrawRectangle(New Pen(_bordercolorFocus), 0, 0, Width - 1, Height - 1)
+            Using pen As New Pen(_bordercolorFocus)
+                e.Graphics.DrawRectangle(pen, 0, 0, Width - 1, Height - 1)
+            End Using
         Else
-            e.Graphics.DrawRectangle(New Pen(_bordercolor), 0, 0, Width - 1, Height - 1)
+            Using pen As New Pen(_bordercolor)
+                e.Graphics.DrawRectangle(pen, 0, 0, Width - 1, Height - 1)
+            End Using
         End If
     End Sub
 
@@ -325,6 +333,9 @@ Partial Public Class FlatButton
         ' the mouse is still over the button after a click.
         keepDown = True ' hak
 
+        ' As with a Button, the form takes the button's DialogResult, which closes a modal dialog.
+        ParentForm.DialogResult = _dialogResult
+
         ' e is Nothing when the click comes from the keyboard, a mnemonic or PerformClick, so
         ' handlers must not use it.
         RaiseEvent Click(Me, e)
@@ -349,8 +360,8 @@ Partial Public Class FlatButton
 
 #Region " Images "
     Private Sub SetImageRaised()
-        ' Each derived image is built once, on first use, and then reused. With no image set, the
-        ' picture shows nothing.
+        ' Each derived image is built once from the current image, on first use, and then reused.
+        ' With no image set, the picture shows nothing.
         If Not _image Is Nothing AndAlso _imageRaised Is Nothing Then _imageRaised = GetRaisedImage(_image)
         picture.Image = _imageRaised
     End Sub
@@ -415,11 +426,13 @@ Partial Public Class FlatButton
 
             Next
         Next
+        bmp.Dispose()
 
         g = Graphics.FromImage(bmp2)
         ' This must come after the silhouette loop so the original image lands on top of the
         ' shadow.
         g.DrawImage(image, 0, 0) 'copy old image here
+        g.Dispose()
 
         Return bmp2
     End Function

@@ -321,7 +321,7 @@ Partial Public Class Form1
                 InFactor = 3600 / 0.764554857984
             Case "cubic yard per minute (yd³/min)"
                 InFactor = 60 / 0.764554857984
-            Case "cubic yard per second (yd³/min)"
+            Case "cubic yard per second (yd³/s)"
                 InFactor = 1 / 0.764554857984
             Case "cubic centimeter per day (cm³/d)"
                 InFactor = 86400000000
@@ -451,7 +451,7 @@ Partial Public Class Form1
                 OutFactor = 3600 / 0.764554857984
             Case "cubic yard per minute (yd³/min)"
                 OutFactor = 60 / 0.764554857984
-            Case "cubic yard per second (yd³/min)"
+            Case "cubic yard per second (yd³/s)"
                 OutFactor = 1 / 0.764554857984
             Case "cubic centimeter per day (cm³/d)"
                 OutFactor = 86400000000

@@ -979,7 +979,7 @@ Partial Public Class Form1
                 InFactor = 0.00980665
             Case "kilogram force centimeter (kgf·cm)"
                 InFactor = 0.0980665
-            Case "gram force centimeter (gf·m)"
+            Case "gram force centimeter (gf·cm)"
                 InFactor = 0.0000980665
             Case "kilogram force millimeter (kgf·mm)"
                 InFactor = 0.00980665
@@ -1025,7 +1025,7 @@ Partial Public Class Form1
                 OutFactor = 0.00980665
             Case "kilogram force centimeter (kgf·cm)"
                 OutFactor = 0.0980665
-            Case "gram force centimeter (gf·m)"
+            Case "gram force centimeter (gf·cm)"
                 OutFactor = 0.0000980665
             Case "kilogram force millimeter (kgf·mm)"
                 OutFactor = 0.00980665
@@ -1291,7 +1291,7 @@ Partial Public Class Form1
                 InFactor = 1
             Case "centimeter squared per second (c²/s)"
                 InFactor = 0.0001
-            Case "millimeter squared per second (m²/s)"
+            Case "millimeter squared per second (mm²/s)"
                 InFactor = 0.000001
             Case "square inch per second (in²/s)"
                 InFactor = 0.00064516
@@ -1323,7 +1323,7 @@ Partial Public Class Form1
                 OutFactor = 1
             Case "centimeter squared per second (c²/s)"
                 OutFactor = 0.0001
-            Case "millimeter squared per second (m²/s)"
+            Case "millimeter squared per second (mm²/s)"
                 OutFactor = 0.000001
             Case "square inch per second (in²/s)"
                 OutFactor = 0.00064516

@@ -272,7 +272,7 @@ Partial Public Class Form1
             Case "picofaraday (carbon 12 based)(pF)"
                 InFactor = 0.00000009648531
             Case "Franklin (fr)", "statcoulomb (sCb)"
-                InFactor = 0.0000000009648531
+                InFactor = 0.0000000003335641
         End Select
         Select Case lbUnitsOut.SelectedItem
             Case "gigacoulomd (GC)"
@@ -308,7 +308,7 @@ Partial Public Class Form1
             Case "picofaraday (carbon 12 based)(pF)"
                 OutFactor = 0.00000009648531
             Case "Franklin (fr)", "statcoulomb (sCb)"
-                OutFactor = 0.0000000009648531
+                OutFactor = 0.0000000003335641
         End Select
         Results = InFactor / OutFactor * Qty
     End Sub

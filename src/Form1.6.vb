@@ -40,7 +40,7 @@ Partial Public Class Form1
             Case "gilbert (Gi)"
                 InFactor = 0.7957747
             Case "ESU of current (statampere)", "statampere"
-                InFactor = 0.00000000003335641
+                InFactor = 0.0000000003335641
         End Select
 
         'OUT
@@ -58,7 +58,7 @@ Partial Public Class Form1
             Case "gilbert (Gi)"
                 OutFactor = 0.7957747
             Case "ESU of current (statampere)", "statampere"
-                OutFactor = 0.00000000003335641
+                OutFactor = 0.0000000003335641
         End Select
 
         ' Example: 2 kA to mA gives (1000 / 0.001) * 2 = 2,000,000.

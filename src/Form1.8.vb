@@ -40,7 +40,7 @@ Partial Public Class Form1
             Case "nanolitre (nL)"
                 InFactor = 0.000000001
             Case "cubic kilometer (k³)"
-                InFactor = 1000000000
+                InFactor = 1000000000000
             Case "cubic meter (m³)"
                 InFactor = 1000
             Case "cubic centimeter (cc)(cm³)"
@@ -78,7 +78,7 @@ Partial Public Class Form1
             Case "fluid ounces, U.S. (oz)"
                 InFactor = 0.0295735295625#
             Case "fluid ounces, U.K. (oz)"
-                InFactor = 0.035516400734375#
+                InFactor = 0.0284131205875#
             Case "dram"
                 InFactor = 0.0036966911953125#
             Case "minim"
@@ -100,17 +100,17 @@ Partial Public Class Form1
             Case "barrel, U.S. dry (bbl)"
                 InFactor = 115.62712#
             Case "bushel, U.S. (bu)"
-                InFactor = 35.230907#
+                InFactor = 35.23907016688#
             Case "bushel, U.K. (bu)"
                 InFactor = 36.3687#
             Case "peck, U.S."
-                InFactor = 8.80772675#
+                InFactor = 8.80976754172#
             Case "peck, U.K."
                 InFactor = 9.092175#
             Case "dry quart, U.S. (qt)"
-                InFactor = 1.10096584375#
+                InFactor = 1.101220942715#
             Case "dry pint, U.S. (pt)"
-                InFactor = 0.550482921875#
+                InFactor = 0.5506104713575#
             Case "butt, U.K."
                 InFactor = 476.9619#
             Case "bag, U.K."
@@ -146,7 +146,7 @@ Partial Public Class Form1
             Case "nanolitre (nL)"
                 OutFactor = 0.000000001
             Case "cubic kilometer (k³)"
-                OutFactor = 1000000000
+                OutFactor = 1000000000000
             Case "cubic meter (m³)"
                 OutFactor = 1000
             Case "cubic centimeter (cc)(cm³)"
@@ -184,7 +184,7 @@ Partial Public Class Form1
             Case "fluid ounces, U.S. (oz)"
                 OutFactor = 0.0295735295625#
             Case "fluid ounces, U.K. (oz)"
-                OutFactor = 0.035516400734375#
+                OutFactor = 0.0284131205875#
             Case "dram"
                 OutFactor = 0.0036966911953125#
             Case "minim"
@@ -206,17 +206,17 @@ Partial Public Class Form1
             Case "barrel, U.S. dry (bbl)"
                 OutFactor = 115.62712#
             Case "bushel, U.S. (bu)"
-                OutFactor = 35.230907#
+                OutFactor = 35.23907016688#
             Case "bushel, U.K. (bu)"
                 OutFactor = 36.3687#
             Case "peck, U.S."
-                OutFactor = 8.80772675#
+                OutFactor = 8.80976754172#
             Case "peck, U.K."
                 OutFactor = 9.092175#
             Case "dry quart, U.S. (qt)"
-                OutFactor = 1.10096584375#
+                OutFactor = 1.101220942715#
             Case "dry pint, U.S. (pt)"
-                OutFactor = 0.550482921875#
+                OutFactor = 0.5506104713575#
             Case "butt, U.K."
                 OutFactor = 476.9619#
             Case "bag, U.K."
@@ -311,6 +311,9 @@ Partial Public Class Form1
         ' Print Page to the printer.
         e.Graphics.DrawString(Mid(textToPrint, b + 1), myFont, _
             Brushes.Black, rectPrintingArea, fmt)
+
+        myFont.Dispose()
+        fmt.Dispose()
 
         ' Advancing by the measured count makes the next page start with the first line that did
         ' not fit.
@@ -418,6 +421,7 @@ Partial Public Class Form1
         Dim pen As New Pen(Color.SteelBlue, 1)
         Me.SuspendLayout()
         e.Graphics.DrawRectangle(pen, rect)
+        pen.Dispose()
         Me.ResumeLayout()
     End Sub
     Private Sub pnlMain_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlMain.Paint
@@ -429,18 +433,24 @@ Partial Public Class Form1
         e.Graphics.DrawRectangle(pen, lbUnitsOut.Location.X - 1, lbUnitsOut.Location.Y - 1, lbUnitsOut.Width + 1, lbUnitsOut.Height + 1)
         e.Graphics.DrawRectangle(pen, tbQtyIn.Location.X - 1, tbQtyIn.Location.Y - 1, tbQtyIn.Width + 1, tbQtyIn.Height + 1)
         e.Graphics.DrawRectangle(pen, tbResults.Location.X - 1, tbResults.Location.Y - 1, tbResults.Width + 1, tbResults.Height + 1)
+        pen.Dispose()
         Me.ResumeLayout()
     End Sub
     Private Sub lblTime_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles lblTime.Paint
         ' The gradient runs from white at the top to grey at the bottom, spanning the label
         ' height.
-        e.Graphics.FillRectangle(New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, lblTime.Height), Color.White, Color.FromArgb(210, 220, 221)), ClientRectangle)
-        e.Graphics.DrawRectangle(New Pen(Color.SteelBlue, 1), 0, 0, lblTime.Width - 1, lblTime.Height - 1)
-        Dim sf As New StringFormat
-        sf.Alignment = StringAlignment.Center
-        ' The text is centred on half the label width and drawn 2 pixels below the top edge.
-        e.Graphics.DrawString(lblTime.Text, New System.Drawing.Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point), (New Pen(Color.Black)).Brush, lblTime.Width / 2, 2, sf)
-        sf.Dispose()
+        Using gradient As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, lblTime.Height), Color.White, Color.FromArgb(210, 220, 221)), _
+              border As New Pen(Color.SteelBlue, 1), _
+              timeFont As New System.Drawing.Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point), _
+              textBrush As New SolidBrush(Color.Black)
+            e.Graphics.FillRectangle(gradient, ClientRectangle)
+            e.Graphics.DrawRectangle(border, 0, 0, lblTime.Width - 1, lblTime.Height - 1)
+            Dim sf As New StringFormat
+            sf.Alignment = StringAlignment.Center
+            ' The text is centred on half the label width and drawn 2 pixels below the top edge.
+            e.Graphics.DrawString(lblTime.Text, timeFont, textBrush, lblTime.Width / 2, 2, sf)
+            sf.Dispose()
+        End Using
     End Sub
 
 #End Region

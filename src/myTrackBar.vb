@@ -79,7 +79,7 @@ Public Class myTrackBar
         If sender Is picButton Then posX = posX + picButton.Left - picButton.Width / 2
 
         Try
-            value = (posX * (MaxBar - MinBar)) / (pnlTrack.Width - picButton.Width)
+            value = MinBar + (posX * (MaxBar - MinBar)) / (pnlTrack.Width - picButton.Width)
         Catch ex As SystemException
             value = 0
         End Try
@@ -110,7 +110,7 @@ Public Class myTrackBar
             End If
 
             Try
-                value = (posX * (MaxBar - MinBar)) / (pnlTrack.Width - picButton.Width)
+                value = MinBar + (posX * (MaxBar - MinBar)) / (pnlTrack.Width - picButton.Width)
             Catch ex As SystemException
                 value = 0
             End Try

@@ -66,13 +66,15 @@ Namespace System.Management
         End Sub
 
         ''' <summary>
-        ''' Raises the observer's ObjectReady once per instance before returning, on the caller's
-        ''' thread. (WMI raises them later, on a thread of its own.)
+        ''' Returns at once and, as WMI does, raises the observer's ObjectReady once per instance
+        ''' later, on a thread of its own. An exception in a handler stays in that task.
         ''' </summary>
         Public Sub GetInstances(ByVal watcher As ManagementOperationObserver)
-            For Each obj As ManagementObject In Machine.Instances(className)
-                watcher.OnObjectReady(obj)
-            Next
+            Threading.Tasks.Task.Run(Sub()
+                                         For Each obj As ManagementObject In Machine.Instances(className)
+                                             watcher.OnObjectReady(obj)
+                                         Next
+                                     End Sub)
         End Sub
     End Class
 

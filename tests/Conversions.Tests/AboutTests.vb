@@ -43,18 +43,31 @@ Public Class AboutTests
                   End Sub)
     End Sub
 
+    ''' <summary>Drive rows arrive from WMI's own thread; the check Windows makes under a debugger
+    ''' refuses a control touched from there.</summary>
     <Fact>
     Public Sub SystemInfoListsThisMachine()
-        WithAbout(Sub(about)
-                      about.btnSysInfo.PerformClick()
-                      Dim osName As String = File.ReadAllLines("/etc/os-release").First(Function(line) line.StartsWith("PRETTY_NAME=")).Substring(12).Trim(""""c)
-                      Assert.Equal(osName, Row(about, "OS Name"))
-                      Dim memTotal As String = File.ReadAllLines("/proc/meminfo").First(Function(line) line.StartsWith("MemTotal:")).Split(" "c).First(Function(part) IsNumeric(part))
-                      Assert.Equal(Int(CDbl(memTotal) * 1024 / 1000000) & " Megabytes", Row(about, "Total Physical Memory"))
-                      Assert.Equal(Environment.ProcessorCount.ToString(), Row(about, "Number of Processors"))
-                      Assert.NotEqual("", Row(about, "Processor"))
-                      Assert.Contains(about.lvwSystemInformation.Items.Cast(Of ListViewItem)(), Function(item) item.SubItems(1).Text.StartsWith("Drive Size:"))
-                  End Sub)
+        Dim checking As Boolean = Control.CheckForIllegalCrossThreadCalls
+        Control.CheckForIllegalCrossThreadCalls = True
+        Try
+            WithAbout(Sub(about)
+                          about.btnSysInfo.PerformClick()
+                          Dim osName As String = File.ReadAllLines("/etc/os-release").First(Function(line) line.StartsWith("PRETTY_NAME=")).Substring(12).Trim(""""c)
+                          Assert.Equal(osName, Row(about, "OS Name"))
+                          Dim memTotal As String = File.ReadAllLines("/proc/meminfo").First(Function(line) line.StartsWith("MemTotal:")).Split(" "c).First(Function(part) IsNumeric(part))
+                          Assert.Equal(Int(CDbl(memTotal) * 1024 / 1000000) & " Megabytes", Row(about, "Total Physical Memory"))
+                          Assert.Equal(Environment.ProcessorCount.ToString(), Row(about, "Number of Processors"))
+                          Assert.NotEqual("", Row(about, "Processor"))
+                          Dim drive As Func(Of ListViewItem, Boolean) = Function(item) item.SubItems(1).Text.StartsWith("Drive Size:")
+                          Dim deadline As Date = Now.AddSeconds(10)
+                          While Not about.lvwSystemInformation.Items.Cast(Of ListViewItem)().Any(drive) AndAlso Now < deadline
+                              Application.DoEvents()
+                          End While
+                          Assert.True(about.lvwSystemInformation.Items.Cast(Of ListViewItem)().Any(drive))
+                      End Sub)
+        Finally
+            Control.CheckForIllegalCrossThreadCalls = checking
+        End Try
     End Sub
 
     <Fact>

@@ -53,6 +53,18 @@ Public Class CalculatorTests
     End Sub
 
     <Fact>
+    Public Sub TrackbarWithAMinimumFollowsClickAndDrag()
+        Ui.Run(Sub()
+                   Dim bar As New myTrackBar With {.Min = 100}
+                   Dim travel As Integer = bar.pnlTrack.Width - bar.picButton.Width
+                   Ui.Raise(bar.pnlTrack, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, travel \ 2, 5, 0))
+                   Assert.Equal(CInt(100 + (travel \ 2) * 155 / travel), bar.value)
+                   Ui.Raise(bar.pnlTrack, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, travel, 5, 0))
+                   Assert.Equal(255, bar.value)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DecimalsBecomeFractionsApproximateOrExact()
         Ui.Run(Sub()
                    Dim calculator As Dec2Frac = OpenDec2Frac()
@@ -77,6 +89,7 @@ Public Class CalculatorTests
                    Assert.Equal("3 / 30", Enter(calculator, "0.1"))
                    calculator.lstFixedDenominator.SelectedItem = "   360°"
                    Assert.Equal("90°", Enter(calculator, "1/4"))
+                   Assert.Equal("270°", Enter(calculator, "3/4 "))
                End Sub)
     End Sub
 
@@ -86,6 +99,7 @@ Public Class CalculatorTests
                    Dim calculator As Dec2Frac = OpenDec2Frac()
                    Assert.Equal(3.25, CDbl(Enter(calculator, "3 1/4")))
                    Assert.Equal(0.75, CDbl(Enter(calculator, "3/4")))
+                   Assert.Equal(0.75, CDbl(Enter(calculator, "3/4 ")))
                    Assert.Equal("", Enter(calculator, "/4"))
                    Assert.Equal("Check Entry Format", calculator.ErrorProvider1.GetError(calculator.txtValueIn))
                    Ui.Press(calculator, ChrW(13))

@@ -2,8 +2,10 @@ Imports Conversions
 
 Public Class ConversionTests
 
-    ''' <summary>One known pair a category (Energy also its mended AMU and electronvolt factors),
-    ''' temperature both ways across the offset and frequency to wavelength and back.</summary>
+    ''' <summary>One known pair a category (Energy also its mended AMU and electronvolt factors, and
+    ''' Charge, Current and Volume their mended franklin, statampere, cubic kilometre and U.K.
+    ''' fluid ounce factors), temperature both ways across the offset and frequency to wavelength
+    ''' and back.</summary>
     <Theory>
     <InlineData("Acceleration", 1, "free fall, gravity (g)", "meter per second squared (m/s²)", 9.80665)>
     <InlineData("Angle", 1, "revolution (r)", "degree (º)", 360)>
@@ -11,7 +13,9 @@ Public Class ConversionTests
     <InlineData("Area", 1, "acre", "square meter (m²)", 4046.8564224)>
     <InlineData("Capacitance", 1, "microfarad (µF)", "picofarad (pF)", 1000000)>
     <InlineData("Charge", 1, "Amphere hour (A-h)", "Coulomb (Cb)", 3600)>
+    <InlineData("Charge", 1, "Franklin (fr)", "Coulomb (Cb)", 0.0000000003335641)>
     <InlineData("Current", 2, "kiloampere (kA)", "milliampere (mA)", 2000000)>
+    <InlineData("Current", 1, "statampere", "Ampere (A)", 0.0000000003335641)>
     <InlineData("Density", 1, "pound per cubic inch (lb/in³)", "pound per cubic foot (lb/ft³)", 1728)>
     <InlineData("Energy", 1, "kilowatt hour (kW-h)", "joule (J)", 3600000)>
     <InlineData("Energy", 1, "atmoic mass unit (chemical) (AMU(chemical))", "joule (J)", 0.000000000149209479)>
@@ -38,6 +42,8 @@ Public Class ConversionTests
     <InlineData("ViscosityDynamic", 1, "poise", "pascal second (Pa·S)", 0.1)>
     <InlineData("ViscosityKinematic", 1, "square inch per second (in²/s)", "meter squared per second (m²/s)", 0.00064516)>
     <InlineData("Volume", 1, "gallon, U.S. (gal)", "litre (L)", 3.785411784)>
+    <InlineData("Volume", 1, "cubic kilometer (k³)", "litre (L)", 1000000000000.0)>
+    <InlineData("Volume", 1, "gallon, U.K. (gal)", "fluid ounces, U.K. (oz)", 160)>
     Public Sub ConvertsAKnownPair(ByVal category As String, ByVal qty As Double, ByVal unitIn As String, ByVal unitOut As String, ByVal expected As Double)
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.StartMain()

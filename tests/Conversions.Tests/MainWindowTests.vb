@@ -61,6 +61,36 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
+    Private Shared Function Solid(ByVal colour As Color) As Bitmap
+        Dim image As New Bitmap(1, 1)
+        image.SetPixel(0, 0, colour)
+        Return image
+    End Function
+
+    ''' <summary>A category button shows its newest image, softened, and a button's DialogResult
+    ''' closes a modal dialog with that result.</summary>
+    <Fact>
+    Public Sub FlatButtonShowsItsNewImageAndGivesADialogItsResult()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ui.StartMain()
+                   Dim category As FlatButton = CType(Ui.Field(main, "_btnVolume"), FlatButton)
+                   category.Image = Solid(Color.Red)
+                   category.Image = Solid(Color.Blue)
+                   Assert.Equal(Color.FromArgb(76, 76, 255).ToArgb(), CType(category.picture.Image, Bitmap).GetPixel(0, 0).ToArgb())
+                   category.Image = Nothing
+                   Assert.Null(category.picture.Image)
+
+                   Dim dialog As New Form
+                   Dim okay As New FlatButton With {.DialogResult = DialogResult.OK}
+                   dialog.Controls.Add(okay)
+                   Ui.OnDialog(Of Form)(Sub(shown)
+                                            okay.PerformClick()
+                                            If shown.DialogResult = DialogResult.None Then shown.Close()
+                                        End Sub, main)
+                   Assert.Equal(DialogResult.OK, dialog.ShowDialog())
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub EnterCalculatesThenClearsAndEditsClearTheResult()
         Ui.Run(Sub()
