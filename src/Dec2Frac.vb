@@ -117,12 +117,10 @@ Public Class Dec2Frac
 #Region "Toolbar Buttons"
 
     Private Sub Toolbar1_ButtonClick(ByVal sender As Object, ByVal e As DotNetWidgets.DotNetToolbarItemClickEventArgs) Handles Toolbar1.ButtonClick
-        Dim Pressed As Boolean = True
-
         If e.Button Is btnOnTop Then
             ' Toggles pinning; Dec2Frac_Deactivate reads Pushed to decide whether to stay on top
             ' or minimize.
-            If btnOnTop.Pushed = Pressed Then
+            If btnOnTop.Pushed Then
                 btnOnTop.Pushed = False
                 Me.TopMost = False
             Else
@@ -726,10 +724,8 @@ Public Class Dec2Frac
 #End Region
 
     Private Sub Dec2Frac_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Dim Pressed As Boolean = True
-
         ' Unless pinned, the form minimizes whenever another window takes focus.
-        If btnOnTop.Pushed = Pressed Then
+        If btnOnTop.Pushed Then
             Me.TopMost = True
         Else
             Me.TopMost = False

@@ -20,14 +20,10 @@ Partial Public Class Form1
     ''' values, or a unit converts differently in each direction.
     ''' </summary>
     Private Sub ConvertCurrent()
-        Dim m As Object
-
         'IN
-        m = lbUnitsIn.SelectedItem
-
         ' Matching is exact text against the list box item, so a renamed or respaced item falls
         ' through with its factor left unchanged.
-        Select Case m
+        Select Case lbUnitsIn.SelectedItem
             Case "Ampere (A)"
                 InFactor = 1.0
             Case "kiloampere (kA)"
@@ -44,9 +40,7 @@ Partial Public Class Form1
         End Select
 
         'OUT
-        m = lbUnitsOut.SelectedItem
-
-        Select Case m
+        Select Case lbUnitsOut.SelectedItem
             Case "Ampere (A)"
                 OutFactor = 1.0
             Case "kiloampere (kA)"
@@ -83,12 +77,8 @@ Partial Public Class Form1
     ''' identical, name for name and value for value.
     ''' </summary>
     Private Sub ConvertDensity()
-        Dim m As Object
-
         'IN
-        m = lbUnitsIn.SelectedItem
-
-        Select Case m
+        Select Case lbUnitsIn.SelectedItem
             Case "grain per cubic centimeter (gr/cm³)"
                 InFactor = 4.045263798857143
             Case "grain per cubic foot (gr/ft³)"
@@ -164,9 +154,7 @@ Partial Public Class Form1
         End Select
 
         'OUT
-        m = lbUnitsOut.SelectedItem
-
-        Select Case m
+        Select Case lbUnitsOut.SelectedItem
             Case "grain per cubic centimeter (gr/cm³)"
                 OutFactor = 4.045263798857143
             Case "grain per cubic foot (gr/ft³)"

@@ -64,15 +64,13 @@ Partial Public Class Form1
 
     Private Sub ConversionCalc_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         '+++ Enter must calculate +++++++++++++++++++++++++++
-        Const CR As Keys = Keys.Enter
-        Dim Bool As Boolean = True
 
         ' Keys.Enter has the value 13, the carriage-return code that Enter produces as a KeyChar,
         ' so the key enum can be compared with the character code.
         Select Case Asc(e.KeyChar)
-            Case CR
+            Case Keys.Enter
                 ' While Ok2Clear is set, Enter empties both fields instead of calculating.
-                If Ok2Clear = Bool Then
+                If Ok2Clear Then
                     tbQtyIn.Clear()
                     tbResults.Clear()
                 Else

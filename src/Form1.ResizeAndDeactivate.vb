@@ -56,9 +56,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Form1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
 
-        Const tPushed As Boolean = True
-
-        If btnOnTop.Pushed = tPushed Then
+        If btnOnTop.Pushed Then
             TopMost = True
         Else
             TopMost = False

@@ -119,9 +119,6 @@ Partial Public Class Gradient_Button
 #Region "Custom Code"
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-        Const tMouseHover As Boolean = True
-        Const tDownMouse As Boolean = True
-
         Dim cSize As SizeF = New SizeF
         ' Each gradient runs vertically from y = 0 to Height. All four brushes are built on every
         ' paint, even though only one fill is used.
@@ -133,7 +130,7 @@ Partial Public Class Gradient_Button
         ' A disabled button shows only the disabled fill, with no hover or focus drawing, but its
         ' text still uses the normal text brush.
         If Me.Enabled = True Then
-            If SwapMouse = tMouseHover Then
+            If SwapMouse Then
                 e.Graphics.FillRectangle(brush_FillGradient, Me.ClientRectangle)
             Else 'Not mouse hovering
                 e.Graphics.FillRectangle(brush_Fill, Me.ClientRectangle)
@@ -145,7 +142,7 @@ Partial Public Class Gradient_Button
                 DottedLine.DashStyle = DashStyle.Dot
                 ' The pressed focus rectangle starts at 3,3 instead of 2,2, so it moves with the
                 ' shifted text. At the default 62x62 size it is 56x56.
-                If DownMouse = tDownMouse And Me.Enabled = True Then
+                If DownMouse And Me.Enabled = True Then
                     e.Graphics.DrawRectangle(DottedLine, 3, 3, Me.Width - 6, Me.Height - 6)
                 Else
                     e.Graphics.DrawRectangle(DottedLine, 2, 2, Me.Width - 6, Me.Height - 6)
@@ -160,7 +157,7 @@ Partial Public Class Gradient_Button
         cSize = e.Graphics.MeasureString(Me.Text, Me.Font)
         ' While pressed, the text moves 1 pixel right and half a pixel down to look pushed in.
         ' Example: Width 62, text 30 wide gives x = 31 - 15 + 1 = 17.
-        If DownMouse = tDownMouse And Me.Enabled = True Then
+        If DownMouse And Me.Enabled = True Then
             ControlPaint.DrawBorder3D(e.Graphics, Me.ClientRectangle, Border3DStyle.Bump)
             e.Graphics.DrawString(Me.Text, Me.Font, brush_Text, _
             System.Convert.ToInt32(Me.Width / 2) - System.Convert.ToInt32(cSize.Width / 2) + 1, _
@@ -180,29 +177,25 @@ Partial Public Class Gradient_Button
     End Sub
 
     Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
-        Const tMouseHover As Boolean = False
-        SwapMouse = tMouseHover
+        SwapMouse = False
         Invalidate()
         MyBase.OnMouseLeave(New EventArgs())
     End Sub
 
     Protected Overrides Sub OnMouseEnter(ByVal e As EventArgs)
-        Const tMouseHover As Boolean = True
-        SwapMouse = tMouseHover
+        SwapMouse = True
         Invalidate()
         MyBase.OnMouseEnter(New EventArgs)
     End Sub
 
     Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
-        Const tDownMouse As Boolean = True
-        DownMouse = tDownMouse
+        DownMouse = True
         Invalidate()
         MyBase.OnMouseDown(e)
     End Sub
 
     Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
-        Const tDownMouse As Boolean = False
-        DownMouse = tDownMouse
+        DownMouse = False
         Invalidate()
         MyBase.OnMouseUp(e)
     End Sub
@@ -224,11 +217,10 @@ Partial Public Class Gradient_Button
     ''' Press
     ''' </summary>
     Protected Overloads Overrides Sub OnKeyDown(ByVal kevent As System.Windows.Forms.KeyEventArgs)
-        Const tDownMouse As Boolean = True
         ' Only Space sets the pressed look, and only Space reaches the base handler, so other keys
         ' never raise KeyDown from here.
         If kevent.KeyCode = Keys.Space Then
-            DownMouse = tDownMouse
+            DownMouse = True
             Invalidate()
             MyBase.OnKeyDown(kevent)
         End If
@@ -238,11 +230,10 @@ Partial Public Class Gradient_Button
     ''' Release
     ''' </summary>
     Protected Overloads Overrides Sub OnKeyUp(ByVal kevent As System.Windows.Forms.KeyEventArgs)
-        Const tDownMouse As Boolean = False
         ' Only Space clears the pressed look and reaches the base handler, so releasing another
         ' key never raises KeyUp from here.
         If kevent.KeyCode = Keys.Space Then
-            DownMouse = tDownMouse
+            DownMouse = False
             Invalidate()
             MyBase.OnKeyUp(kevent)
         End If

@@ -45,11 +45,9 @@ Public Class PI
 #Region "Toolbar Buttons"
 
     Private Sub Toolbar1_ButtonClick(ByVal sender As Object, ByVal e As DotNetWidgets.DotNetToolbarItemClickEventArgs) Handles Toolbar1.ButtonClick
-        Dim Pressed As Boolean = True
-
         If e.Button Is btnOnTop Then
             ' Toggles pinning the form above other windows.
-            If btnOnTop.Pushed = Pressed Then
+            If btnOnTop.Pushed Then
                 btnOnTop.Pushed = False
                 Me.TopMost = False
             Else
