@@ -242,7 +242,7 @@ Public Class About
         '-------------------------------------------------------------------------------------------
 
         lvItem = lvwSystemInformation.Items.Add("Operating System:")
-        lvItem.SubItems.Add("".ToString())
+        lvItem.SubItems.Add("")
         lvItem = Nothing
         Dim wmiOS As New System.Management.ManagementObjectSearcher("SELECT * FROM Win32_OperatingSystem")
         Dim item As System.Management.ManagementObject
@@ -258,22 +258,22 @@ Public Class About
         lvItem.SubItems.Add(strOSVersion.ToString())
         lvItem = Nothing
         lvItem = lvwSystemInformation.Items.Add("OS System Root")
-        lvItem.SubItems.Add([Environment].GetFolderPath(Environment.SpecialFolder.System).ToString())
+        lvItem.SubItems.Add([Environment].GetFolderPath(Environment.SpecialFolder.System))
         lvItem = Nothing
         lvItem = lvwSystemInformation.Items.Add("Computer Name")
-        lvItem.SubItems.Add(SystemInformation.ComputerName.ToString())
+        lvItem.SubItems.Add(SystemInformation.ComputerName)
         lvItem = Nothing
         lvItem = lvwSystemInformation.Items.Add("User Name")
-        lvItem.SubItems.Add(SystemInformation.UserName.ToString())
+        lvItem.SubItems.Add(SystemInformation.UserName)
         lvItem = Nothing
         lvItem = lvwSystemInformation.Items.Add("Network")
         lvItem.SubItems.Add(SystemInformation.Network.ToString())
         lvItem = Nothing
         lvItem = lvwSystemInformation.Items.Add("User Domain Name")
-        lvItem.SubItems.Add(SystemInformation.UserDomainName.ToString())
+        lvItem.SubItems.Add(SystemInformation.UserDomainName)
         lvItem = Nothing
         lvItem = lvwSystemInformation.Items.Add("IP Address")
-        lvItem.SubItems.Add(GetIPAddress.ToString())
+        lvItem.SubItems.Add(GetIPAddress())
         lvItem = Nothing
         lvItem = lvwSystemInformation.Items.Add("BootMode")
         lvItem.SubItems.Add(SystemInformation.BootMode.ToString())
@@ -282,7 +282,7 @@ Public Class About
         '-------------------------------------------------------------------------------------------
 
         lvItem = lvwSystemInformation.Items.Add("Computer System:")
-        lvItem.SubItems.Add("".ToString())
+        lvItem.SubItems.Add("")
         lvItem = Nothing
 
         Dim querybio As New System.Management.SelectQuery("Win32_bios")
@@ -335,7 +335,7 @@ Public Class About
         lvItem = lvwSystemInformation.Items.Add("Total Physical Memory")
         ' Bytes are divided by 1,000,000 and truncated, e.g. 8,589,934,592 bytes shows as 8589
         ' Megabytes.
-        lvItem.SubItems.Add(Int(CDbl(strTPM) / 1000000) & " Megabytes".ToString())
+        lvItem.SubItems.Add(Int(CDbl(strTPM) / 1000000) & " Megabytes")
         lvItem = Nothing
 
         '-------------------------------------------------------------------------------------------
@@ -348,7 +348,7 @@ Public Class About
         Dim prn As String
         For Each prn In System.Drawing.Printing.PrinterSettings.InstalledPrinters
             lvItem = lvwSystemInformation.Items.Add("")
-            lvItem.SubItems.Add(prn.ToString())
+            lvItem.SubItems.Add(prn)
             lvItem = Nothing
         Next
 

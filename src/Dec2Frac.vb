@@ -59,7 +59,7 @@ Public Class Dec2Frac
 
     Private Sub Dec2Frac_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' ENTER keystroke will automatically calculate results and place in top textbox
-        If Asc(e.KeyChar) = 13 Then
+        If e.KeyChar = ControlChars.Cr Then
             If Ok2Clear = False Then
                 Calculate()
             Else
@@ -101,7 +101,7 @@ Public Class Dec2Frac
         Key = e.KeyChar
         ' Allows digits, backspace, ".", "/" and space, and each of ".", "/" and space only once,
         ' so "2 3/8" and "2.375" can be typed but "1//2" cannot.
-        If (Key > "/" And Key < ":") Or Key = vbBack Or Key = "." Or Asc(Key) = 47 Or Asc(Key) = 32 Then
+        If (Key > "/" And Key < ":") Or Key = vbBack Or Key = "." Or Key = "/" Or Key = " " Then
             If Key = "."c Or Key = "/"c Or Key = " "c Then
                 If txtValueIn.Text.IndexOf(Key) >= 0 Then
                     e.Handled = True
@@ -307,7 +307,7 @@ Public Class Dec2Frac
                     End If
                 Else
                     If rbVariable.ImageIndex = 2 Then
-                        txtResults.Text = Whole & "  " & DotNetFracConvert(CDbl(DecPortion)).ToString
+                        txtResults.Text = Whole & "  " & DotNetFracConvert(CDbl(DecPortion))
                     Else
                         txtResults.Text = Whole & "  " & FixedDec2Frac(CDbl(DecPortion))
                     End If

@@ -34,8 +34,7 @@ Partial Public Class FlatButton
         _showFocus = False
         TabStop = False
 
-        ' 0 is DialogResult.None.
-        _dialogResult = 0
+        _dialogResult = System.Windows.Forms.DialogResult.None
     End Sub
 
 

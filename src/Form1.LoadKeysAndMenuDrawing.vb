@@ -33,7 +33,7 @@ Partial Public Class Form1
         DisableCopy()
 
         '++++ Do a quick status bar welcome ++++++++++++++++++++++++
-        StatusProgram.Text = " Welcome " & SystemInformation.UserName.ToString
+        StatusProgram.Text = " Welcome " & SystemInformation.UserName
 
         '++++ Sort the units ++++++++++++++++++++++++++++++
         btnSort.Pushed = True
@@ -116,9 +116,7 @@ Partial Public Class Form1
             ' Empty branches let digits, backspace, '.' and '-' through. Every other typed
             ' character is swallowed.
             Case "0"c To "9"c
-            ' Keys.Back equals 8, the backspace character code, so backspace still edits the
-            ' field.
-            Case Chr(System.Windows.Forms.Keys.Back)
+            Case ControlChars.Back
             Case "."c
             Case "-"c
             Case Else
