@@ -34,18 +34,18 @@ Public Class About
         ' Each file is read in its own Try. A file that fails leaves its box empty without a
         ' message.
         Try
-            Dim fileDNumberR As String = "\License.rtf"
-            Dim strReaderR As New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & fileDNumberR)
-            rtbLicense.Rtf = strReaderR.ReadToEnd
-            strReaderR.Close()
+            Dim fileName As String = "\License.rtf"
+            Dim reader As New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & fileName)
+            rtbLicense.Rtf = reader.ReadToEnd
+            reader.Close()
         Catch
         End Try
         Try
-            Dim strReader2 As System.IO.StreamReader
-            Dim fileDNumberR As String = "\ContactUs.rtf"
-            strReader2 = New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & fileDNumberR)
-            rtbContactUs.Rtf = strReader2.ReadToEnd
-            strReader2.Close()
+            Dim reader As System.IO.StreamReader
+            Dim fileName As String = "\ContactUs.rtf"
+            reader = New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & fileName)
+            rtbContactUs.Rtf = reader.ReadToEnd
+            reader.Close()
         Catch
         End Try
         lblCredits.Text = "For Contributions to this program" & ControlChars.CrLf & ControlChars.CrLf & _

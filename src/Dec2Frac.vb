@@ -230,25 +230,24 @@ Public Class Dec2Frac
             If BlankPos > 0 And BlankPos < SlashPos Then
                 ' this fraction is preceded with a whole number
                 Whole = txtValueIn.Text.Remove(BlankPos, txtValueIn.Text.Length - BlankPos)
-                Numerator = txtValueIn.Text.Remove(0, BlankPos + 1)
-                SlashPos = Numerator.IndexOf("/")
-                Denominator = Numerator.Remove(SlashPos, Numerator.Length - SlashPos)
-                Numerator = Numerator.Remove(0, SlashPos + 1)
-                ' Denominator holds the text before the slash and Numerator the text after; the
-                ' first is divided by the second, so "3 1/4" gives 3 + 1/4 = 3.25.
-                Results = CDbl(Whole) + Val(Denominator) / Val(Numerator)
+                Denominator = txtValueIn.Text.Remove(0, BlankPos + 1)
+                SlashPos = Denominator.IndexOf("/")
+                Numerator = Denominator.Remove(SlashPos, Denominator.Length - SlashPos)
+                Denominator = Denominator.Remove(0, SlashPos + 1)
+                ' "3 1/4" gives 3 + 1/4 = 3.25.
+                Results = CDbl(Whole) + Val(Numerator) / Val(Denominator)
                 txtResults.Text = Results.ToString
                 EnableCopy()
                 Ok2Clear = True
                 Exit Sub
             Else
                 ' this is a pure fraction, a whole number is not input
-                Denominator = txtValueIn.Text.Remove(SlashPos, txtValueIn.Text.Length - SlashPos)
-                Numerator = txtValueIn.Text.Remove(0, SlashPos + 1)
-                If Denominator.Length > 0 And Numerator.Length > 0 Then
+                Numerator = txtValueIn.Text.Remove(SlashPos, txtValueIn.Text.Length - SlashPos)
+                Denominator = txtValueIn.Text.Remove(0, SlashPos + 1)
+                If Numerator.Length > 0 And Denominator.Length > 0 Then
                     ' Val returns Double, so a zero after the slash yields Infinity or NaN instead
                     ' of an error.
-                    Results = Val(Denominator) / Val(Numerator)
+                    Results = Val(Numerator) / Val(Denominator)
                     txtResults.Text = Results.ToString
                     EnableCopy()
                     Ok2Clear = True
@@ -433,22 +432,22 @@ Public Class Dec2Frac
             If BlankPos > 0 And BlankPos < SlashPos Then
                 ' this fraction is preceded with a whole number
                 Whole = txtValueIn.Text.Remove(BlankPos, txtValueIn.Text.Length - BlankPos)
-                Numerator = txtValueIn.Text.Remove(0, BlankPos + 1)
-                SlashPos = Numerator.IndexOf("/")
-                Denominator = Numerator.Remove(SlashPos, Numerator.Length - SlashPos)
-                Numerator = Numerator.Remove(0, SlashPos + 1)
+                Denominator = txtValueIn.Text.Remove(0, BlankPos + 1)
+                SlashPos = Denominator.IndexOf("/")
+                Numerator = Denominator.Remove(SlashPos, Denominator.Length - SlashPos)
+                Denominator = Denominator.Remove(0, SlashPos + 1)
                 ' "1 1/2" gives 1.5, shown as 540°.
-                Degrees = CDbl(Whole) + Val(Denominator) / Val(Numerator)
+                Degrees = CDbl(Whole) + Val(Numerator) / Val(Denominator)
                 txtResults.Text = CDbl(Degrees) * 360 & "°"
                 EnableCopy()
                 Ok2Clear = True
                 Exit Sub
             Else
                 ' this is a pure fraction, a whole number is not input
-                Denominator = txtValueIn.Text.Remove(SlashPos, txtValueIn.Text.Length - SlashPos)
-                Numerator = txtValueIn.Text.Remove(0, SlashPos + 1)
-                If Denominator.Length > 0 And Numerator.Length > 0 Then
-                    Degrees = Val(Denominator) / Val(Numerator)
+                Numerator = txtValueIn.Text.Remove(SlashPos, txtValueIn.Text.Length - SlashPos)
+                Denominator = txtValueIn.Text.Remove(0, SlashPos + 1)
+                If Numerator.Length > 0 And Denominator.Length > 0 Then
+                    Degrees = Val(Numerator) / Val(Denominator)
                     txtResults.Text = CDbl(Degrees) * 360 & "°"
                     EnableCopy()
                     Ok2Clear = True

@@ -269,19 +269,19 @@ Partial Public Class FlatButton
 
 #Region " Keyboard events "
 
-    Private Sub NewFlatButton_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Enter
+    Private Sub FlatButton_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Enter
         If (ShowFocus) Then
             SetMouseOver()
         End If
     End Sub
 
-    Private Sub NewFlatButton_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Leave
+    Private Sub FlatButton_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Leave
         SetMouseLeave()
     End Sub
 
 #End Region
 
-    Private Sub NewFlatButton_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles MyBase.Paint
+    Private Sub FlatButton_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles MyBase.Paint
         If blueBorder Then
             ' A 1px pen covers width + 1 pixels, so Width - 1 keeps the right and bottom edges
             ' inside the control.
@@ -314,7 +314,7 @@ Partial Public Class FlatButton
         label.Width = Width - (picture.Left + picture.Width) - 1
     End Sub
 
-    Private Sub NewFlatButton_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
+    Private Sub FlatButton_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
         LayOutControls()
     End Sub
 
@@ -343,7 +343,7 @@ Partial Public Class FlatButton
     End Sub
 #End Region
 
-    Private Sub NewFlatButton_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles MyBase.KeyPress
+    Private Sub FlatButton_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles MyBase.KeyPress
         If (ShowFocus) Then
             Select Case e.KeyChar
                 Case " "c, ControlChars.Cr

@@ -45,9 +45,9 @@ Partial Public Class Form1
    CmnuPaste.Click, CmnuMDec2Frac.Click, CmnuMPICalc.Click, CmnuMWinCalc.Click, CmnuSIPrefixes.Click, _
    CmnuMSIPrefixes.Click, CmnuAbout.Click, CmnuPrint.Click, CmnuSort.Click, CmnuEquivalents.Click, _
    CmnuMEquivalents.Click
-        Dim pr2 As PI
-        Dim df2 As Dec2Frac
-        Dim oa2 As About
+        Dim piCalculator As PI
+        Dim fractionCalculator As Dec2Frac
+        Dim aboutBox As About
 
         Select Case sender.Text
 
@@ -67,30 +67,30 @@ Partial Public Class Form1
 
             Case "Print"
                 Dim PrintDialog1 As New PrintDialog
-                Dim tmplaFormula As String
+                Dim formula As String
 
                 ' This only builds the formula text for the printout; nothing here computes the
                 ' result. FlowVolume prints Out/In, while the default prints In/Out.
                 ' For example, Qty 2, InFactor 1000 and OutFactor 1 prints "2 * (1000 / 1)" by
                 ' default, but "2 * (1 / 1000)" for FlowVolume.
                 If ConversionType = "Temperature" Then
-                    tmplaFormula = TemperatureFormula
+                    formula = TemperatureFormula
                 ElseIf ConversionType = "FlowVolume" Then
-                    tmplaFormula = Qty & " * (" & OutFactor.ToString & " / " & _
+                    formula = Qty & " * (" & OutFactor.ToString & " / " & _
                             InFactor.ToString & ")"
                 ElseIf ConversionType = "Frequency" Then
                     ' Frequency sides 1 and 2 print a reciprocal formula with the speed of light,
                     ' divided by the quantity exactly as typed in tbQtyIn rather than the parsed
                     ' Qty.
                     If (ConversionSide = 1) Or (ConversionSide = 2) Then
-                        tmplaFormula = "(" & CStr(OutFactor) & " * " & CStr(InFactor) & _
+                        formula = "(" & CStr(OutFactor) & " * " & CStr(InFactor) & _
                                 " * " & CStr(SpeedOfLight) & ") / " & tbQtyIn.Text
                     Else
-                        tmplaFormula = Qty & " * (" & OutFactor.ToString & " / " & _
+                        formula = Qty & " * (" & OutFactor.ToString & " / " & _
                                  InFactor.ToString & ")"
                     End If
                 Else
-                    tmplaFormula = Qty & " * (" & InFactor.ToString & " / " & _
+                    formula = Qty & " * (" & InFactor.ToString & " / " & _
                            OutFactor.ToString & ")"
                 End If
 
@@ -99,7 +99,7 @@ Partial Public Class Form1
                 textToPrint = lblConversionCategory.Text & vbNewLine & vbNewLine & tbQtyIn.Text & _
                     " " & lbUnitsIn.SelectedItem & " = " & tbResults.Text & " " & _
                     lbUnitsOut.SelectedItem & vbNewLine & vbNewLine & _
-                    "Using the following formula:" & vbNewLine & tmplaFormula & vbNewLine & _
+                    "Using the following formula:" & vbNewLine & formula & vbNewLine & _
                     vbNewLine & "Courtesy of Contoso Labs"
 
                 Try
@@ -160,14 +160,14 @@ Partial Public Class Form1
             Case "PI Calculator"
                 TopMost = False
                 btnOnTop.Pushed = False
-                pr2 = New PI
-                pr2.Show()
+                piCalculator = New PI
+                piCalculator.Show()
 
             Case "Decimals and Fractions"
                 TopMost = False
                 btnOnTop.Pushed = False
-                df2 = New Dec2Frac
-                df2.Show()
+                fractionCalculator = New Dec2Frac
+                fractionCalculator.Show()
 
             Case "SI Unit Prefixes"
                 TopMost = False
@@ -200,8 +200,8 @@ Partial Public Class Form1
             Case "About Conversions"
                 TopMost = False
                 btnOnTop.Pushed = False
-                oa2 = New About
-                oa2.ShowDialog()
+                aboutBox = New About
+                aboutBox.ShowDialog()
 
             Case "Exit"
                 Me.Dispose()

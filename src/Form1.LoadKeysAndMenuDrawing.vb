@@ -109,7 +109,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub tbValueIn_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbQtyIn.KeyPress
+    Private Sub tbQtyIn_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbQtyIn.KeyPress
         '+++ verify that data entered is okay ++++++++++++++++++++
 
         Select Case e.KeyChar
@@ -158,7 +158,7 @@ Partial Public Class Form1
     CmnuSort.DrawItem, CmnuEquivalents.DrawItem, CmnuMEquivalents.DrawItem, _
     CmnuAbout.DrawItem, Sep1.DrawItem, Sep2.DrawItem, Sep3.DrawItem, Sep4.DrawItem, Sep5.DrawItem, Sep6.DrawItem, Sep7.DrawItem, Sep8.DrawItem, Sep9.DrawItem
 
-        Dim T As Byte
+        Dim imageIndex As Byte
         'Mid size of image list is 18
 
         '+++file item menu ++++++++++++++++++++++++++++++++++++++
@@ -195,44 +195,44 @@ Partial Public Class Form1
             Case "COPY"
                 ' Stateful items use a pair of image indices: the lower one when enabled and the
                 ' next one when disabled.
-                If CmnuCopy.Enabled = True Then T = 2
-                If CmnuCopy.Enabled = False Then T = 3
+                If CmnuCopy.Enabled = True Then imageIndex = 2
+                If CmnuCopy.Enabled = False Then imageIndex = 3
             Case "PASTE"
-                If CmnuPaste.Enabled = True Then T = 4
-                If CmnuPaste.Enabled = False Then T = 5
+                If CmnuPaste.Enabled = True Then imageIndex = 4
+                If CmnuPaste.Enabled = False Then imageIndex = 5
             Case "PRINT"
-                If CmnuPrint.Enabled = True Then T = 14
-                If CmnuPrint.Enabled = False Then T = 15
+                If CmnuPrint.Enabled = True Then imageIndex = 14
+                If CmnuPrint.Enabled = False Then imageIndex = 15
             Case "SORT ITEMS"
                 ' The sort icon follows lbUnitsIn.Sorted, not a menu state.
-                If lbUnitsIn.Sorted = True Then T = 13
-                If lbUnitsIn.Sorted = False Then T = 12
+                If lbUnitsIn.Sorted = True Then imageIndex = 13
+                If lbUnitsIn.Sorted = False Then imageIndex = 12
             Case "CLEAR CALCULATOR"
-                If CmnuClearCalc.Enabled = True Then T = 0
-                If CmnuClearCalc.Enabled = False Then T = 1
+                If CmnuClearCalc.Enabled = True Then imageIndex = 0
+                If CmnuClearCalc.Enabled = False Then imageIndex = 1
             Case "ALWAYS KEEP VISIBLE"
                 ' The on-top icon follows the toolbar button's Pushed state.
-                If btnOnTop.Pushed = False Then T = 6
-                If btnOnTop.Pushed = True Then T = 10
+                If btnOnTop.Pushed = False Then imageIndex = 6
+                If btnOnTop.Pushed = True Then imageIndex = 10
             Case "CALCULATORS"
-                T = 17
+                imageIndex = 17
             Case "WINDOWS CALCULATOR"
-                T = 18
+                imageIndex = 18
             Case "PI CALCULATOR"
-                T = 11
+                imageIndex = 11
             Case "DECIMALS AND FRACTIONS"
-                T = 16
+                imageIndex = 16
             Case "ABOUT CONVERSIONS"
-                T = 7
+                imageIndex = 7
             Case "HELP TOPICS"
-                T = 8
+                imageIndex = 8
             Case "EXIT"
-                T = 9
+                imageIndex = 9
             Case Else
                 DrawItem(e, CType(sender, MenuItem), Nothing)
                 Exit Sub
         End Select
-        DrawItem(e, CType(sender, MenuItem), imgMenu.Images(T))
+        DrawItem(e, CType(sender, MenuItem), imgMenu.Images(imageIndex))
 
     End Sub
 

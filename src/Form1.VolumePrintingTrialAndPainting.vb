@@ -247,10 +247,10 @@ Partial Public Class Form1
     ''' This is the offset of the first character of textToPrint not yet printed. It is kept between
     ''' PrintPage calls so that each page continues where the last one stopped.
     ''' </summary>
-    Private b As Integer
+    Private printOffset As Integer
 
     ''' <summary>
-    ''' Each call draws one page, starting at offset b.
+    ''' Each call draws one page, starting at printOffset.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, _
        ByVal e As System.Drawing.Printing.PrintPageEventArgs) _
@@ -304,12 +304,12 @@ Partial Public Class Form1
         Dim fmt As New StringFormat(StringFormatFlags.LineLimit)
 
         'Measure the String.
-        e.Graphics.MeasureString(Mid(textToPrint, b + 1), myFont, _
+        e.Graphics.MeasureString(Mid(textToPrint, printOffset + 1), myFont, _
             New SizeF(marginBoundsWidth, marginBounds), fmt, _
             charsFitted, linesFilled)
 
         ' Print Page to the printer.
-        e.Graphics.DrawString(Mid(textToPrint, b + 1), myFont, _
+        e.Graphics.DrawString(Mid(textToPrint, printOffset + 1), myFont, _
             Brushes.Black, rectPrintingArea, fmt)
 
         myFont.Dispose()
@@ -317,15 +317,15 @@ Partial Public Class Form1
 
         ' Advancing by the measured count makes the next page start with the first line that did
         ' not fit.
-        b += charsFitted
+        printOffset += charsFitted
 
         ' Check if there are no more characters for the printer, Print Document
-        If b < textToPrint.Length Then
+        If printOffset < textToPrint.Length Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
-            ' Reset b to 0 to ensure that the whole document prints again, if necessary.
-            b = 0
+            ' Reset printOffset to 0 to ensure that the whole document prints again, if necessary.
+            printOffset = 0
         End If
 
     End Sub
@@ -334,7 +334,7 @@ Partial Public Class Form1
 
 #Region " Licensing Status "
 
-    Private Sub lblWebLink_LinkClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblWebLink.LinkClicked
+    Private Sub lblWebLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblWebLink.LinkClicked
         ' Process.Start hands the address to the shell, which opens it in the default browser.
         System.Diagnostics.Process.Start("http://www.unitconverter.example/")
     End Sub

@@ -18,7 +18,7 @@ Partial Public Class Gradient_Button
     ''' <summary>
     ''' True while the pointer is over the control; selects the hover fill.
     ''' </summary>
-    Private SwapMouse As Boolean = False
+    Private HoverMouse As Boolean = False
     Private DownMouse As Boolean = False
     Private HasFocus As Boolean = False
 
@@ -122,7 +122,7 @@ Partial Public Class Gradient_Button
         Dim cSize As SizeF = New SizeF
         ' Each gradient runs vertically from y = 0 to Height. All four brushes are built on every
         ' paint, even though only one fill is used.
-        Dim brush_FillGradient As Brush = New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), FillColorHover, FillColorHover_Gradient)
+        Dim brush_FillHover As Brush = New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), FillColorHover, FillColorHover_Gradient)
         Dim brush_Fill As Brush = New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), _FillColor, _FillColor_Gradient)
         Dim brush_Text As Brush = New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), _TextColor, _TextColor_Gradient)
         Dim brush_FillDisabled As Brush = New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), _FillColorDisabled, _FillColorDisabled_Gradient)
@@ -130,8 +130,8 @@ Partial Public Class Gradient_Button
         ' A disabled button shows only the disabled fill, with no hover or focus drawing, but its
         ' text still uses the normal text brush.
         If Me.Enabled = True Then
-            If SwapMouse Then
-                e.Graphics.FillRectangle(brush_FillGradient, Me.ClientRectangle)
+            If HoverMouse Then
+                e.Graphics.FillRectangle(brush_FillHover, Me.ClientRectangle)
             Else 'Not mouse hovering
                 e.Graphics.FillRectangle(brush_Fill, Me.ClientRectangle)
             End If
@@ -170,20 +170,20 @@ Partial Public Class Gradient_Button
         End If
 
         ' Brushes and the pen hold GDI handles, so each paint disposes them.
-        brush_FillGradient.Dispose()
+        brush_FillHover.Dispose()
         brush_Fill.Dispose()
         brush_Text.Dispose()
         brush_FillDisabled.Dispose()
     End Sub
 
     Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
-        SwapMouse = False
+        HoverMouse = False
         Invalidate()
         MyBase.OnMouseLeave(New EventArgs())
     End Sub
 
     Protected Overrides Sub OnMouseEnter(ByVal e As EventArgs)
-        SwapMouse = True
+        HoverMouse = True
         Invalidate()
         MyBase.OnMouseEnter(New EventArgs)
     End Sub
