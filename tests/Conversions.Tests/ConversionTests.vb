@@ -2,10 +2,10 @@ Imports Conversions
 
 Public Class ConversionTests
 
-    ''' <summary>One known pair a category (Energy also its mended AMU and electronvolt factors, and
-    ''' Charge, Current and Volume their mended franklin, statampere, cubic kilometre and U.K.
-    ''' fluid ounce factors), temperature both ways across the offset and frequency to wavelength
-    ''' and back.</summary>
+    ''' <summary>One known pair a category (Energy also its AMU and electronvolt factors, and Charge,
+    ''' Current and Volume their franklin, statampere, cubic kilometre and U.K. fluid ounce
+    ''' factors), temperature both ways across the offset and frequency to wavelength and
+    ''' back.</summary>
     <Theory>
     <InlineData("Acceleration", 1, "free fall, gravity (g)", "meter per second squared (m/s²)", 9.80665)>
     <InlineData("Angle", 1, "revolution (r)", "degree (º)", 360)>
