@@ -5,7 +5,7 @@ Imports System.Drawing.Rectangle
 Imports System.Drawing.Color
 Imports System.Drawing.Drawing2D
 Imports System.Drawing
-Imports DotNetWidgets.Widgets
+Imports DotNetWidgets
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
